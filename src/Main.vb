@@ -640,7 +640,7 @@ SendAgain:
     Private Sub schneller_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles schneller.Click
         If SpeedComboBox.SelectedIndex > 0 Then
             SpeedComboBox.SelectedIndex = (SpeedComboBox.SelectedIndex - 1)
-            SpeedComboBox.SelectedItem = (SpeedComboBox.SelectedIndex)
+            SpeedComboBox.SelectedItem = SpeedComboBox.Items(SpeedComboBox.SelectedIndex)
             SpeedComboBox.Select(SpeedComboBox.SelectedIndex, 1)
         End If
     End Sub
@@ -649,7 +649,7 @@ SendAgain:
         ' Index 7 is the last of eight items, "1/128".
         If SpeedComboBox.SelectedIndex < 7 Then
             SpeedComboBox.SelectedIndex = (SpeedComboBox.SelectedIndex + 1)
-            SpeedComboBox.SelectedItem = (SpeedComboBox.SelectedIndex)
+            SpeedComboBox.SelectedItem = SpeedComboBox.Items(SpeedComboBox.SelectedIndex)
             SpeedComboBox.Select(SpeedComboBox.SelectedIndex, 1)
         End If
     End Sub
