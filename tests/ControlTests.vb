@@ -9,13 +9,13 @@ Public Class ControlTests
         Ui(Sub() Window.BrightnessComboBox.SelectedIndex = 2)
         Ui(Sub() Window.SpeedComboBox.SelectedIndex = 3)
 
-        Assert.Equal({"brightness 1", "speed divisor 1", "start sequence 3"}, Frames(Sub() Window.P3.PerformClick()))
+        Assert.Equal({"brightness 1", "speed divisor 1", "start sequence 3"}, Frames(Sub() Press(Window.P3)))
         Assert.True(Ui(Function() Window.SpeedComboBox.Enabled AndAlso Window.langsamer.Enabled))
         For Each Button In {"P4", "P5"}
-            Assert.Equal({"start sequence " & Button.Substring(1)}, Frames(Sub() DirectCast(Window.GroupBox1.Controls(Button), Button).PerformClick()))
+            Assert.Equal({"start sequence " & Button.Substring(1)}, Frames(Sub() Press(Window.GroupBox1.Controls(Button))))
             Assert.False(Ui(Function() Window.SpeedComboBox.Enabled OrElse Window.langsamer.Enabled OrElse Window.schneller.Enabled))
         Next
-        Frames(Sub() Window.P1.PerformClick())
+        Frames(Sub() Press(Window.P1))
         Assert.True(Ui(Function() Window.SpeedComboBox.Enabled AndAlso Window.langsamer.Enabled))
     End Sub
 
@@ -24,10 +24,10 @@ Public Class ControlTests
         Connected()
 
         Assert.Equal({"pause", "play", "on/off: off", "on/off: on"}, Frames(Sub()
-                                                                              Window.Pause_Button.PerformClick()
-                                                                              Window.Play_Button.PerformClick()
-                                                                              Window.Off_Button.PerformClick()
-                                                                              Window.Off_Button.PerformClick()
+                                                                              Press(Window.Pause_Button)
+                                                                              Press(Window.Play_Button)
+                                                                              Press(Window.Off_Button)
+                                                                              Press(Window.Off_Button)
                                                                           End Sub))
         Assert.True(Ui(Function() Window.P1.Enabled AndAlso Window.Off_Button.Enabled))
     End Sub
@@ -35,23 +35,15 @@ Public Class ControlTests
     <Fact>
     Public Sub Speed_TheListSendsTwoToThePowerOfTheEntry_AndTheButtonsStepOneEntryAndStopAtTheEnds()
         Connected()
-        Frames(Sub() Window.P1.PerformClick())
+        Frames(Sub() Press(Window.P1))
 
         Assert.Equal({"speed divisor 8"}, Frames(Sub() Window.SpeedComboBox.SelectedIndex = 3))
         Ui(Sub() Window.SpeedComboBox.SelectedIndex = 0)
-        Dim Slower = Frames(Sub()
-                                For Press = 1 To 7
-                                    Window.langsamer.PerformClick()
-                                Next
-                            End Sub)
+        Dim Slower = Frames(Sub() Enumerable.Range(1, 7).ToList().ForEach(Sub(Time) Press(Window.langsamer)))
         Assert.Equal({"speed divisor 2", "speed divisor 4", "speed divisor 8", "speed divisor 16", "speed divisor 32", "speed divisor 64", "speed divisor 128"}, Slower)
         Assert.Equal({"1/128", "False", "True"}, Ui(Function() New String() {Window.SpeedComboBox.Text, Window.langsamer.Enabled, Window.schneller.Enabled}))
 
-        Dim Faster = Frames(Sub()
-                                For Press = 1 To 7
-                                    Window.schneller.PerformClick()
-                                Next
-                            End Sub)
+        Dim Faster = Frames(Sub() Enumerable.Range(1, 7).ToList().ForEach(Sub(Time) Press(Window.schneller)))
         Assert.Equal({"speed divisor 64", "speed divisor 32", "speed divisor 16", "speed divisor 8", "speed divisor 4", "speed divisor 2", "speed divisor 1"}, Faster)
         Assert.Equal({"1/1", "True", "False"}, Ui(Function() New String() {Window.SpeedComboBox.Text, Window.langsamer.Enabled, Window.schneller.Enabled}))
     End Sub
@@ -59,17 +51,17 @@ Public Class ControlTests
     <Fact>
     Public Sub Brightness_TheListAndTheButtonsSendTheEntryPlusOne_AndStopAtTheEnds()
         Connected()
-        Frames(Sub() Window.P1.PerformClick())
+        Frames(Sub() Press(Window.P1))
 
         Assert.Equal({"brightness 2", "brightness 3"}, Frames(Sub()
-                                                                 Window.dunkler.PerformClick()
-                                                                 Window.dunkler.PerformClick()
-                                                                 Window.dunkler.PerformClick()
+                                                                 Press(Window.dunkler)
+                                                                 Press(Window.dunkler)
+                                                                 Press(Window.dunkler)
                                                              End Sub))
         Assert.Equal(2, Ui(Function() Window.BrightnessComboBox.SelectedIndex))
         Assert.Equal({"brightness 2", "brightness 1"}, Frames(Sub()
-                                                                 Window.heller.PerformClick()
-                                                                 Window.heller.PerformClick()
+                                                                 Press(Window.heller)
+                                                                 Press(Window.heller)
                                                              End Sub))
         Assert.False(Ui(Function() Window.heller.Enabled))
         Assert.Equal({"brightness 2"}, Frames(Sub() Window.BrightnessComboBox.SelectedIndex = 1))
@@ -93,7 +85,7 @@ Public Class ControlTests
         Dim Log = Frames(Sub()
                              Window.SerialPort.Write({CByte(7)}, 0, 1)
                              Threading.Thread.Sleep(5)
-                             Window.Pause_Button.PerformClick()
+                             Press(Window.Pause_Button)
                          End Sub)
         Assert.Equal("pause", Log.Last())
         Assert.Contains(Log, Function(Line) Line.StartsWith("dropped frame with wrong CRC: 7,10,6"))

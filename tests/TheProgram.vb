@@ -14,7 +14,7 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Module TheProgram
     Public Window As RGB_Controller.Main
-    ''' <summary>What the window showed when the start had finished: control name, then its text and Enabled.</summary>
+    ''' <summary>What the window showed when the start had finished: each control's name (an unnamed one's parent and index), then its text and Enabled.</summary>
     Public ReadOnly StartState As New Dictionary(Of String, String)
     Public ReadOnly FormsSeen As New HashSet(Of String)
     Public ReadOnly DevicesFile As String = Environment.GetEnvironmentVariable("RGB_PNP_DEVICES")
@@ -26,7 +26,7 @@ Public Module TheProgram
     Private Answering As Boolean
     Private ReadOnly StartLock As New Object
 
-    Private Sub Start()
+    Public Sub Start()
         SyncLock StartLock
             If Window IsNot Nothing Then Return
             File.WriteAllText(DevicesFile, "")
@@ -48,15 +48,19 @@ Public Module TheProgram
                 If Clock.Elapsed.TotalSeconds > 60 Then Throw New TimeoutException("the program did not start")
                 Thread.Sleep(50)
             Loop
-            Window.Invoke(Sub() Record(Window))
+            Window.Invoke(Sub() Record(Window, "Main"))
         End SyncLock
     End Sub
 
-    Private Sub Record(ByVal Parent As Object)
+    Private Sub Record(ByVal Parent As Object, ByVal ParentName As String)
         Dim Children As IEnumerable = If(TypeOf Parent Is ToolStrip, DirectCast(Parent, ToolStrip).Items, If(TypeOf Parent Is ToolStripDropDownItem, DirectCast(Parent, ToolStripDropDownItem).DropDownItems, If(TypeOf Parent Is Control, DirectCast(Parent, Control).Controls, New Object() {})))
+        Dim Index = 0
         For Each Child As Object In Children
-            StartState(CallByName(Child, "Name", CallType.Get)) = CallByName(Child, "Text", CallType.Get) & "|" & CallByName(Child, "Enabled", CallType.Get)
-            Record(Child)
+            Dim Name As String = CallByName(Child, "Name", CallType.Get)
+            If Name = "" Then Name = ParentName & "(" & Index & ")"
+            StartState(Name) = CallByName(Child, "Text", CallType.Get) & "|" & CallByName(Child, "Enabled", CallType.Get)
+            Record(Child, Name)
+            Index += 1
         Next
     End Sub
 
@@ -106,7 +110,13 @@ Public Module TheProgram
                     Said.Add(Open.Text & ": " & If(Message Is Nothing, "", Message.GetValue(Open)))
                     If Replies.Count > 0 Then Reply = Replies.Dequeue()
                 End SyncLock
-                If Reply Is Nothing Then Open.Close() Else Reply(Open)
+                Try
+                    If Reply Is Nothing Then Open.Close() Else Reply(Open)
+                Catch Failure As Exception
+                    SyncLock Said
+                        Said.Add("reply failed: " & Failure.ToString())
+                    End SyncLock
+                End Try
             Next
         Finally
             Answering = False
@@ -121,6 +131,25 @@ Public Module TheProgram
             Next
         Next
     End Function
+
+    ''' <summary>Lets the program run its own events for a while, as a user who waits.</summary>
+    Public Sub Wait(ByVal Milliseconds As Integer)
+        Dim Clock = Stopwatch.StartNew()
+        Do While Clock.ElapsedMilliseconds < Milliseconds
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop
+    End Sub
+
+    ''' <summary>Shows the tab page that holds the button, then clicks it.</summary>
+    Public Sub Press(ByVal Target As Control)
+        Dim Page = Target.Parent
+        Do Until TypeOf Page Is TabPage
+            Page = Page.Parent
+        Loop
+        Window.TabControl1.SelectedTab = Page
+        DirectCast(Target, Button).PerformClick()
+    End Sub
 
     ''' <summary>Clicks the window's button with this text.</summary>
     Public Function Click(ByVal ButtonText As String) As Action(Of Form)
