@@ -46,6 +46,8 @@ Public Class ConnectionTests
             Next
         Finally
             Bridges.ForEach(Sub(Bridge) Bridge.Kill())
+            IO.File.Delete(Silent)
+            IO.File.Delete(Echo)
         End Try
     End Sub
 
