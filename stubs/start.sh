@@ -39,7 +39,6 @@ for _ in $(seq 100); do [ -e "$port" ] && break; sleep 0.05; done
 
 export RGB_PNP_DEVICES=$work/devices.txt
 echo "Silicon Labs CP210x USB to UART Bridge (COM$n) ($port)" > "$RGB_PNP_DEVICES"
-export RGB_BRIDGE_PORT=$port
 
 if [ -z "${DISPLAY:-}" ]; then
   d=99
