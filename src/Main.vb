@@ -126,6 +126,8 @@ Public Class Main
         For Each MY_TAB In Me.TabControl1.TabPages
             AddHandler MY_TAB.Paint, AddressOf Me.TabPage1_Paint
         Next
+        ' Mono's ToolStripComboBox does not pass on its combo box's Click.
+        AddHandler Com_Port_Combo.ComboBox.Click, AddressOf Com_Port_Combo_Click_1
         Me.ResizeRedraw = True
 
     End Sub
@@ -1153,7 +1155,7 @@ Fehler:
         ' Command 12 carries index + 1, so "1", "1/2" and "1/3" send 1, 2 and 3.
         Call Write_RGBtoRS232(12, (BrightnessComboBox.SelectedIndex + 1), 0, 0, 0, 0, 0)
     End Sub
-    Private Sub Com_Port_Combo_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_Port_Combo.Click
+    Private Sub Com_Port_Combo_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Every click on the port list rescans the ports and clears the connection state.
         Call Search_Ports()
     End Sub

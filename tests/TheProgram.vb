@@ -183,7 +183,8 @@ Public Module TheProgram
         Start()
         File.WriteAllLines(DevicesFile, Devices)
         Return Dialogs(Sub()
-                           Window.Com_Port_Combo.PerformClick()
+                           ' A user's click reaches the hosted combo box, not the ToolStripComboBox.
+                           GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Window.Com_Port_Combo.ComboBox, {EventArgs.Empty})
                            Window.Com_Port_Combo.SelectedItem = Port
                        End Sub, Click("OK"))
     End Function
