@@ -168,6 +168,7 @@ Public Class Main
             ' gradient.
             lg = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(e.ClipRectangle.X, e.ClipRectangle.Y, e.ClipRectangle.Width, e.ClipRectangle.Height), Color.DarkGray, Color.WhiteSmoke, System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal)
             e.Graphics.FillRectangle(lg, e.ClipRectangle.X, e.ClipRectangle.Y, e.ClipRectangle.Width, e.ClipRectangle.Height)
+            lg.Dispose()
         Catch ex As Exception
 
         End Try
@@ -1142,7 +1143,7 @@ Fehler:
         Call Write_RGBtoRS232(11, 2 ^ (SpeedComboBox.SelectedIndex), 0, 0, 0, 0, 0)
     End Sub
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrightnessComboBox.SelectedIndexChanged
-        If BrightnessComboBox.SelectedIndex > 2 Then
+        If BrightnessComboBox.SelectedIndex > 1 Then
             dunkler.Enabled = False
         Else
             dunkler.Enabled = True
@@ -1196,6 +1197,8 @@ Fehler:
             Next comName
 
         Next obj
+        PnPEntities.Dispose()
+        Searcher.Dispose()
 
         ' Return all ports found
         Return ports

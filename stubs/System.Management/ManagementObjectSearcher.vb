@@ -7,6 +7,7 @@ Imports System.Collections.ObjectModel
 Namespace System.Management
 
     Public Class ManagementObjectSearcher
+        Implements IDisposable
         Private ReadOnly QueryText As String
 
         Public Sub New(ByVal queryString As String)
@@ -22,10 +23,19 @@ Namespace System.Management
             Next
             Return Found
         End Function
+
+        ' The searcher holds no connection between queries, so there is nothing to release.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObjectCollection
         Inherits Collection(Of ManagementObject)
+        Implements IDisposable
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Clear()
+        End Sub
     End Class
 
     Public Class ManagementObject
