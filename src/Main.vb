@@ -127,7 +127,7 @@ Public Class Main
             AddHandler MY_TAB.Paint, AddressOf Me.TabPage1_Paint
         Next
         ' Mono's ToolStripComboBox does not pass on its combo box's Click.
-        AddHandler Com_Port_Combo.ComboBox.Click, AddressOf Com_Port_Combo_Click_1
+        AddHandler Com_Port_Combo.ComboBox.Click, AddressOf Com_Port_Combo_Click
         Me.ResizeRedraw = True
 
     End Sub
@@ -135,7 +135,7 @@ Public Class Main
     ''' Choosing a port always runs the full handshake. Main_Shown picks index 0 to connect at
     ''' start-up.
     ''' </summary>
-    Private Sub Com_Port_Combo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_Port_Combo.SelectedIndexChanged
+    Private Sub Com_Port_Combo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_Port_Combo.SelectedIndexChanged
         Try
             ' The count check keeps Connect off an empty list.
             If Not Com_Port_Combo.Items.Count <= 0 Then
@@ -518,7 +518,7 @@ SendAgain:
         End With
         Target = Nothing
     End Sub
-    Private Sub Main_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub Main_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         'RESIZE TAB CONTROL
         Me.TabControl1.Width = Me.Size.Width - 10
         ' The panels stay 55 pixels narrower than the tab control. At the 768-pixel minimum width
@@ -545,7 +545,7 @@ SendAgain:
         Timer1.Stop()
         DelayEnde = False
     End Function
-    Private Sub Timer1_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         DelayEnde = True
     End Sub
     ''' <summary>
@@ -558,7 +558,7 @@ SendAgain:
     End Sub
 
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P1.Click, P2.Click, P3.Click, P4.Click, P5.Click, P6.Click, P7.Click, P8.Click, P9.Click
+    Private Sub P1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles P1.Click, P2.Click, P3.Click, P4.Click, P5.Click, P6.Click, P7.Click, P8.Click, P9.Click
 
         Cursor.Current = Cursors.WaitCursor
 
@@ -691,7 +691,7 @@ SendAgain:
             PRG2_TableLayoutPanel.ColumnCount = Step_Nr2
         End If
     End Sub
-    Private Sub Send_PRG_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Send_PRG1.Click
+    Private Sub Send_PRG1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Send_PRG1.Click
         Dim H As Byte
 
 
@@ -891,7 +891,7 @@ Fehler:
         MsgBox(STR_Text(1), MsgBoxStyle.Exclamation)
 
     End Sub
-    Private Sub PRG_Laden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles laden1.Click
+    Private Sub laden1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles laden1.Click
 
         Dim Z As Byte
         Dim FILENAME As String
@@ -1045,7 +1045,7 @@ Fehler:
 
         End If
     End Sub
-    Private Sub EndeToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitPrg.Click
+    Private Sub ExitPrg_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitPrg.Click
         Me.Close()
     End Sub
     Private Sub Pause_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pause_Button.Click
@@ -1127,7 +1127,7 @@ Fehler:
             MsgBox(STR_Text(10), MsgBoxStyle.Exclamation, STR_Text(10))
         End If
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SpeedComboBox.SelectedIndexChanged
+    Private Sub SpeedComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SpeedComboBox.SelectedIndexChanged
         If SpeedComboBox.SelectedIndex > 6 Then
             langsamer.Enabled = False
         Else
@@ -1142,7 +1142,7 @@ Fehler:
         ' 8 for "1/8", and index 7 sends 128, which still fits in a Byte.
         Call Write_RGBtoRS232(11, 2 ^ (SpeedComboBox.SelectedIndex), 0, 0, 0, 0, 0)
     End Sub
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrightnessComboBox.SelectedIndexChanged
+    Private Sub BrightnessComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrightnessComboBox.SelectedIndexChanged
         If BrightnessComboBox.SelectedIndex > 1 Then
             dunkler.Enabled = False
         Else
@@ -1156,7 +1156,7 @@ Fehler:
         ' Command 12 carries index + 1, so "1", "1/2" and "1/3" send 1, 2 and 3.
         Call Write_RGBtoRS232(12, (BrightnessComboBox.SelectedIndex + 1), 0, 0, 0, 0, 0)
     End Sub
-    Private Sub Com_Port_Combo_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Com_Port_Combo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Every click on the port list rescans the ports and clears the connection state.
         Call Search_Ports()
     End Sub

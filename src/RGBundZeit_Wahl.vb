@@ -44,7 +44,7 @@ Public Class RGBundZeit_Wahl
     ''' Bound to Shown, not Load, so it runs once the dialog is visible. Any language setting other
     ''' than exactly "Deutsch" gives English text.
     ''' </summary>
-    Private Sub RGBundZeit_Wahl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+    Private Sub RGBundZeit_Wahl_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
         If My.Settings.Sprache = "Deutsch" Then 'Sprache prüfen
         Else
@@ -115,7 +115,7 @@ Public Class RGBundZeit_Wahl
         G_NumericUpDown.Value = 0
         B_NumericUpDown.Value = 0
     End Sub
-    Private Sub C_Tuerkis_hell_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C_Cyan.Click
+    Private Sub C_Cyan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C_Cyan.Click
         R_NumericUpDown.Value = 0
         G_NumericUpDown.Value = 255
         B_NumericUpDown.Value = 255
