@@ -160,14 +160,12 @@ Public Class Main
 
     Private Sub TabPage1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles TabPage1.Paint, TabPage2.Paint, TabPage4.Paint
         Dim lg As System.Drawing.Drawing2D.LinearGradientBrush
-        Dim PageNum As Integer
 
         Try
-            PageNum = Me.TabControl1.TabPages.IndexOf(CType(sender, TabPage))
             ' The gradient spans only the clip rectangle, so a partial repaint gets its own full
             ' gradient.
-            lg = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(e.ClipRectangle.X, e.ClipRectangle.Y, e.ClipRectangle.Width, e.ClipRectangle.Height), Color.DarkGray, Color.WhiteSmoke, System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal)
-            e.Graphics.FillRectangle(lg, e.ClipRectangle.X, e.ClipRectangle.Y, e.ClipRectangle.Width, e.ClipRectangle.Height)
+            lg = New System.Drawing.Drawing2D.LinearGradientBrush(e.ClipRectangle, Color.DarkGray, Color.WhiteSmoke, System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal)
+            e.Graphics.FillRectangle(lg, e.ClipRectangle)
             lg.Dispose()
         Catch ex As Exception
 
@@ -176,7 +174,6 @@ Public Class Main
     Private Sub Connect()
         Dim INbyte(1) As Byte
         Dim CRC As UShort = 0
-        Dim SB(8) As Byte
         Dim CKL, CKH, A, B As Byte
         Dim RN1 As String
 
@@ -838,7 +835,6 @@ SendAgain:
     Private Sub Speichern1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Speichern1.Click
 
         Dim FILENAME As String
-        Dim RGB(252) As Byte
         Dim TEXT As String
         Dim Z As Byte
 
@@ -867,7 +863,6 @@ Fehler:
     Private Sub Speichern2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Speichern2.Click
 
         Dim FILENAME As String
-        Dim RGB(252) As Byte
         Dim TEXT As String
         Dim Z As Byte
 
@@ -1164,7 +1159,7 @@ Fehler:
 
         ' Declare variables
         Dim ports As New Dictionary(Of String, String)
-        Dim comPort, name, comName As String
+        Dim name, comName As String
         Dim PnPEntities As ManagementObjectCollection
         Dim Searcher As ManagementObjectSearcher
         ' Get all COM ports currently available 
@@ -1207,11 +1202,8 @@ Fehler:
 
 
     Private Sub Search_Ports()
-        Dim COM_PORT_NAME As String
         Dim Treiber_name As String
         Dim Z As New KeyValuePair(Of String, String)
-        Dim Nr As String
-        Dim test As String
         Dim Num As String
 
         StatusStrip1.Text = STR_Text(12)

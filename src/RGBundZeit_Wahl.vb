@@ -146,8 +146,7 @@ Public Class RGBundZeit_Wahl
     ''' values gives a fully opaque colour.
     ''' </summary>
     Private Sub SET1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SET1.Click 'Farbe zuweisen
-        Dim FARBERGEBNIS As System.Drawing.Color = New Color
-        FARBERGEBNIS = System.Drawing.Color.FromArgb(Convert.ToInt32(R_NumericUpDown.Value), Convert.ToInt32(G_NumericUpDown.Value), Convert.ToInt32(B_NumericUpDown.Value))
+        Dim FARBERGEBNIS As System.Drawing.Color = System.Drawing.Color.FromArgb(Convert.ToInt32(R_NumericUpDown.Value), Convert.ToInt32(G_NumericUpDown.Value), Convert.ToInt32(B_NumericUpDown.Value))
         PRE1.BackColor = FARBERGEBNIS 'Farbe zuweisen
         My.Settings.Predefcol1 = FARBERGEBNIS
         My.Settings.Save()
@@ -155,16 +154,14 @@ Public Class RGBundZeit_Wahl
     End Sub
 
     Private Sub SET2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SET2.Click
-        Dim FARBERGEBNIS As System.Drawing.Color = New Color
-        FARBERGEBNIS = System.Drawing.Color.FromArgb(Convert.ToInt32(R_NumericUpDown.Value), Convert.ToInt32(G_NumericUpDown.Value), Convert.ToInt32(B_NumericUpDown.Value))
+        Dim FARBERGEBNIS As System.Drawing.Color = System.Drawing.Color.FromArgb(Convert.ToInt32(R_NumericUpDown.Value), Convert.ToInt32(G_NumericUpDown.Value), Convert.ToInt32(B_NumericUpDown.Value))
         PRE2.BackColor = FARBERGEBNIS 'Farbe zuweisen
         My.Settings.Predefcol2 = FARBERGEBNIS
         My.Settings.Save()
     End Sub
 
     Private Sub SET3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SET3.Click
-        Dim FARBERGEBNIS As System.Drawing.Color = New Color
-        FARBERGEBNIS = System.Drawing.Color.FromArgb(Convert.ToInt32(R_NumericUpDown.Value), Convert.ToInt32(G_NumericUpDown.Value), Convert.ToInt32(B_NumericUpDown.Value))
+        Dim FARBERGEBNIS As System.Drawing.Color = System.Drawing.Color.FromArgb(Convert.ToInt32(R_NumericUpDown.Value), Convert.ToInt32(G_NumericUpDown.Value), Convert.ToInt32(B_NumericUpDown.Value))
         PRE3.BackColor = FARBERGEBNIS 'Farbe zuweisen
         My.Settings.Predefcol3 = FARBERGEBNIS
         My.Settings.Save()
