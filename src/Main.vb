@@ -465,8 +465,7 @@ Ende:
                     SerialPort.Read(INbyte, 0, 1)
                     If INbyte(0) <> 97 Then
                         If Timer2.Enabled = True Then Timer2.Stop()
-                        ' In a RetryCancel box MsgBox returns 2 for Cancel.
-                        If MsgBox(STR_Text(3), MsgBoxStyle.RetryCancel) = 2 Then
+                        If MsgBox(STR_Text(3), MsgBoxStyle.RetryCancel) = MsgBoxResult.Cancel Then
 
                             ' Close raises the quit prompt in Main_FormClosing, but End on the
                             ' next line stops the process whatever the answer.
@@ -849,7 +848,7 @@ SendAgain:
             My.Computer.FileSystem.WriteAllText(FILENAME, Step_Nr1.ToString, False)
             My.Computer.FileSystem.WriteAllText(FILENAME, vbCrLf, True)
 
-            For Z = 0 To &H32
+            For Z = 0 To 50
                 TEXT = PRG1(0, Z).ToString & "," & PRG1(1, Z).ToString & "," & PRG1(2, Z).ToString & "," & PRG1(3, Z).ToString & "," & (PRG1(4, Z))
 
                 My.Computer.FileSystem.WriteAllText(FILENAME, TEXT, True)
@@ -874,7 +873,7 @@ Fehler:
             My.Computer.FileSystem.WriteAllText(FILENAME, Step_Nr2.ToString, False)
             My.Computer.FileSystem.WriteAllText(FILENAME, vbCrLf, True)
 
-            For Z = 0 To &H32
+            For Z = 0 To 50
                 TEXT = PRG2(0, Z).ToString & "," & PRG2(1, Z).ToString & "," & PRG2(2, Z).ToString & "," & PRG2(3, Z).ToString & "," & (PRG2(4, Z))
 
                 My.Computer.FileSystem.WriteAllText(FILENAME, TEXT, True)
