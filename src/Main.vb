@@ -528,7 +528,7 @@ SendAgain:
     ''' middle of a caller. That is why callers disable the buttons and stop Timer2 first. Time must
     ''' be at least 1, since Timer.Interval rejects smaller values.
     ''' </summary>
-    Public Function sleep(ByRef Time As Integer) As Boolean
+    Public Sub sleep(ByRef Time As Integer)
         Timer1.Interval = Time
         Timer1.Start()
 
@@ -540,7 +540,7 @@ SendAgain:
         Loop
         Timer1.Stop()
         DelayEnde = False
-    End Function
+    End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         DelayEnde = True
     End Sub
