@@ -1202,7 +1202,7 @@ Fehler:
 
     Private Sub Search_Ports()
         Dim Treiber_name As String
-        Dim Z As New KeyValuePair(Of String, String)
+        Dim Z As KeyValuePair(Of String, String)
         Dim Num As String
 
         StatusStrip1.Text = STR_Text(12)

@@ -117,7 +117,6 @@ Partial Public Class RGBSTEP
             ' again once either one is not 0.
             h_new.BackColor = System.Drawing.Color.LightGray
             ü_new.BackColor = System.Drawing.Color.LightGray
-        Else
         End If
         '---------------------------
         '---------------------------
@@ -196,7 +195,6 @@ Partial Public Class RGBSTEP
             b_new.Value = RGBundZeit_Wahl.B_NumericUpDown.Value
             h_new.Value = RGBundZeit_Wahl.H_NumericUpDown.Value
             ü_new.Value = RGBundZeit_Wahl.Ü_NumericUpDown.Value
-        Else
         End If
     End Sub
 End Class
