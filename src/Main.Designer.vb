@@ -66,7 +66,7 @@ Partial Class Main
         Me.Label10 = New System.Windows.Forms.Label
         Me.Label9 = New System.Windows.Forms.Label
         Me.TabPage2 = New System.Windows.Forms.TabPage
-        Me.Textbox2 = New System.Windows.Forms.Label
+        Me.Label_2 = New System.Windows.Forms.Label
         Me.Send_PRG2 = New System.Windows.Forms.Button
         Me.NumericUpDown2 = New System.Windows.Forms.NumericUpDown
         Me.Speichern2 = New System.Windows.Forms.Button
@@ -702,7 +702,7 @@ Partial Class Main
         'TabPage2
         '
         Me.TabPage2.BackColor = System.Drawing.Color.Transparent
-        Me.TabPage2.Controls.Add(Me.Textbox2)
+        Me.TabPage2.Controls.Add(Me.Label_2)
         Me.TabPage2.Controls.Add(Me.Send_PRG2)
         Me.TabPage2.Controls.Add(Me.NumericUpDown2)
         Me.TabPage2.Controls.Add(Me.Speichern2)
@@ -716,16 +716,16 @@ Partial Class Main
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Text = "Programm 2"
         '
-        'Textbox2
+        'Label_2
         '
-        Me.Textbox2.BackColor = System.Drawing.Color.Transparent
-        Me.Textbox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(0, Byte))
-        Me.Textbox2.Location = New System.Drawing.Point(3, 33)
-        Me.Textbox2.Name = "Textbox2"
-        Me.Textbox2.Size = New System.Drawing.Size(85, 27)
-        Me.Textbox2.TabIndex = 45
-        Me.Textbox2.Text = "Number of transitions"
-        Me.Textbox2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.Label_2.BackColor = System.Drawing.Color.Transparent
+        Me.Label_2.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(0, Byte))
+        Me.Label_2.Location = New System.Drawing.Point(3, 33)
+        Me.Label_2.Name = "Label_2"
+        Me.Label_2.Size = New System.Drawing.Size(85, 27)
+        Me.Label_2.TabIndex = 45
+        Me.Label_2.Text = "Number of transitions"
+        Me.Label_2.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'Send_PRG2
         '
@@ -1155,7 +1155,7 @@ Partial Class Main
     Friend WithEvents P7 As System.Windows.Forms.Button
     Friend WithEvents P5 As System.Windows.Forms.Button
     Friend WithEvents P4 As System.Windows.Forms.Button
-    Friend WithEvents Textbox2 As System.Windows.Forms.Label
+    Friend WithEvents Label_2 As System.Windows.Forms.Label
     Friend WithEvents Com_Port_Combo As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents ExitPrg As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Sprachenmenue As System.Windows.Forms.ToolStripMenuItem

@@ -73,9 +73,9 @@ Module Text_Set
                     .Label11.Text = "Haltezeit"
                     .Label3.Text = .Label11.Text
                     .Label_1.Text = "Anzahl der Farbwechsel"
-                    ' The text box takes the label's text, so Label_1 must be set before this
-                    ' line.
-                    .Textbox2.Text = .Label_1.Text
+                    ' Label_2 on the second tab takes Label_1's text, so Label_1 must be set before
+                    ' this line.
+                    .Label_2.Text = .Label_1.Text
 
                     ' Callers look messages up by index, so both language branches must fill the
                     ' same indices with the same meaning. Only indices 0 to 13 are set here. The
@@ -204,9 +204,9 @@ Module Text_Set
                     .FirmwarerevisionToolStripMenuItem.Text = "Show version of firmware"
 
                     .Label_1.Text = "Number of colour transitions"
-                    ' The text box takes the label's text, so Label_1 must be set before this
-                    ' line.
-                    .Textbox2.Text = .Label_1.Text
+                    ' Label_2 on the second tab takes Label_1's text, so Label_1 must be set before
+                    ' this line.
+                    .Label_2.Text = .Label_1.Text
 
                     STR_Text(0) = "Exit program?"
                     STR_Text(1) = "Error accessing data!"
