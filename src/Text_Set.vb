@@ -153,8 +153,7 @@ Module Text_Set
                     Tooltiptexte(0) = "Anteil der Farbe Rot"
                     Tooltiptexte(1) = "Anteil der Farbe Grün"
                     Tooltiptexte(2) = "Anteil der Farbe Blau"
-                    ' Worked number from the text itself: a hold value of 10 is about 10 × 0.13 s
-                    ' = 1.3 s at maximum speed.
+                    ' A hold value of 10 is about 10 × 0.13 s = 1.3 s at maximum speed.
                     Tooltiptexte(3) = "Haltezeit der Farbe (1 = ca. 0,13s bei max. Geschwindigkeit)"
                     Tooltiptexte(4) = "Überblendzeit zur nächsten Farbe (1 = ca. 0,13s bei max. Geschwindigkeit)"
                     Tooltiptexte(5) = "Programmschritt editieren (mit Farb-Vorschau)"
@@ -277,8 +276,7 @@ Module Text_Set
                     Tooltiptexte(0) = "Set intensity of red channel"
                     Tooltiptexte(1) = "Set intensity of green channel"
                     Tooltiptexte(2) = "Set intensity of blue channel"
-                    ' Worked number from the text itself: a hold value of 10 is about 10 × 0.13 s
-                    ' = 1.3 s at maximum speed.
+                    ' A hold value of 10 is about 10 × 0.13 s = 1.3 s at maximum speed.
                     Tooltiptexte(3) = "Set hold-time of colour (1 = approx 0,13s @max. speed)"
                     Tooltiptexte(4) = "Set cross-fade-time to next colour (1 = approx 0,13s @max. speed)"
                     Tooltiptexte(5) = "Edit programm step (with colour-preview)"
